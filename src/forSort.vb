@@ -1,0 +1,6 @@
+''' <summary>
+''' Holds no logic; size and icon come from the designer partial.
+''' </summary>
+Public Class forSort
+
+End Class
