@@ -36,15 +36,18 @@ Public Class ImageComboBox
         r = e.Bounds
 
         Dim s As String = Items(e.Index)
+        Dim textLeft As Integer = r.Left
 
         Try
             ' Picture n belongs to item n. A null or too-short list throws here, and the item is
-            ' drawn without a picture.
+            ' drawn without a picture. The text follows the picture.
             If _images.Count Then
                 e.Graphics.DrawImage(_images(e.Index), r.Left, r.Top)
+                textLeft += _images(e.Index).Width
             End If
         Catch ex As Exception
         End Try
+        TextRenderer.DrawText(e.Graphics, s, e.Font, New Point(textLeft, r.Top), e.ForeColor)
         MyBase.OnDrawItem(e)
     End Sub
 

@@ -12,7 +12,7 @@ Public Class ControlTests
     End Class
 
     <Fact>
-    Public Sub ComboDrawsThePictureOfItsItemAndNoneWithoutPictures()
+    Public Sub ComboDrawsThePictureAndTextOfItsItemAndOnlyTextWithoutPictures()
         Using combo As New DrawingCombo, canvas As New Bitmap(32, 16), red As New Bitmap(16, 16), blue As New Bitmap(16, 16)
             Using g As Graphics = Graphics.FromImage(red)
                 g.Clear(Color.Red)
@@ -23,12 +23,15 @@ Public Class ControlTests
             combo.Items.AddRange(New Object() {"0", "1"})
             combo.images = New ArrayList From {red, blue}
             Using g As Graphics = Graphics.FromImage(canvas)
-                combo.Draw(New DrawItemEventArgs(g, combo.Font, New Rectangle(0, 0, 32, 16), 1, DrawItemState.None))
+                Dim inked = Function(left As Integer) Enumerable.Range(left, 16).Any(Function(x) canvas.GetPixel(x, 8).ToArgb() <> combo.BackColor.ToArgb())
+                combo.Draw(New DrawItemEventArgs(g, combo.Font, New Rectangle(0, 0, 32, 16), 1, DrawItemState.None, combo.ForeColor, combo.BackColor))
                 Assert.Equal(Color.Blue.ToArgb(), canvas.GetPixel(8, 8).ToArgb())
+                Assert.True(inked(16))
 
                 combo.images = Nothing
-                combo.Draw(New DrawItemEventArgs(g, combo.Font, New Rectangle(0, 0, 32, 16), 0, DrawItemState.None))
-                Assert.Equal(canvas.GetPixel(24, 8), canvas.GetPixel(8, 8))
+                combo.Draw(New DrawItemEventArgs(g, combo.Font, New Rectangle(0, 0, 32, 16), 0, DrawItemState.None, combo.ForeColor, combo.BackColor))
+                Assert.False(inked(16))
+                Assert.True(inked(0))
             End Using
         End Using
     End Sub
