@@ -32,8 +32,7 @@ Public Class ImageComboBox
             Exit Sub
         End If
 
-        Dim r As New Rectangle
-        r = e.Bounds
+        Dim r As Rectangle = e.Bounds
 
         Dim s As String = Items(e.Index)
         Dim textLeft As Integer = r.Left
