@@ -1,5 +1,5 @@
 ''' <summary>
-''' The main window's jobs, through forMain as the program builds it.
+''' What the main window does, through forMain as the program builds it.
 ''' </summary>
 Public Class MainWindowTests
 
